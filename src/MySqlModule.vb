@@ -5,7 +5,7 @@ Module MySqlModule
     ' Columns of the first row of the last DBQueryReader, as text in select order.
     Public sqlDataQuery() As String
 
-    Private Function OpenConnection() As MySqlConnection
+    Friend Function OpenConnection() As MySqlConnection
         Dim conn As New MySqlConnection(ConfigurationManager.ConnectionStrings("telranorTesterDB").ConnectionString)
         conn.Open()
         Return conn

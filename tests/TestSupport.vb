@@ -1,4 +1,3 @@
-Imports System.Configuration
 Imports MySql.Data.MySqlClient
 
 ' The forms share one display and one database, so the tests run one at a time.
@@ -33,8 +32,7 @@ Module TestSupport
 
     ' Runs sql with values as @p0, @p1, ... and returns the first column of the first row.
     Public Function Scalar(sql As String, ParamArray values() As Object) As Object
-        Using conn As New MySqlConnection(ConfigurationManager.ConnectionStrings("telranorTesterDB").ConnectionString)
-            conn.Open()
+        Using conn = OpenConnection()
             Dim command As New MySqlCommand(sql, conn)
             For i As Integer = 0 To values.Length - 1
                 command.Parameters.AddWithValue("@p" & i, values(i))
