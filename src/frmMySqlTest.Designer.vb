@@ -200,7 +200,7 @@ Partial Class frmMySqlTest
         '
         'OpenFileDB
         '
-        Me.OpenFileDB.Filter = """Excel Files(xlsx,xls,xlw)|*.xlsx;*.xls;*.xlw"""
+        Me.OpenFileDB.Filter = "Excel Files(xlsx,xls,xlw)|*.xlsx;*.xls;*.xlw"
         '
         'Button3
         '
