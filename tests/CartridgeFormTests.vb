@@ -33,7 +33,7 @@ Public Class CartridgeFormTests
 
     <Fact>
     Public Sub ReadFillsTheBoxesOrNA()
-        StoreCartridge("T-READ", "40.5")
+        StoreCartridge("T-READ")
         form.txbPV_SN.Text = "T-READ"
         form.btnReadDB.PerformClick()
         Assert.Equal("T-READ|2021-05-03 |40.5|120|2.2|5.1", Boxes())
@@ -45,7 +45,7 @@ Public Class CartridgeFormTests
 
     <Fact>
     Public Sub UpdateAfterReadStoresTheBoxes()
-        StoreCartridge("T-UPD", "40.5")
+        StoreCartridge("T-UPD")
         form.txbPV_SN.Text = "T-UPD"
         form.btnReadDB.PerformClick()
         form.txbPV_Freq.Text = "39.9"
@@ -58,7 +58,7 @@ Public Class CartridgeFormTests
 
     <Fact>
     Public Sub UpdateWithABadDateIsRefused()
-        StoreCartridge("T-UPD", "40.5")
+        StoreCartridge("T-UPD")
         FillBoxes("T-UPD", "05/03/2021", "1", "2", "3", "4")
         Assert.Throws(Of MySqlException)(Sub() form.btnUpdateDB.PerformClick())
         Assert.Equal("1|2021-05-03|40.5|120|2.2|5.1", StoredCartridge("T-UPD"))
@@ -73,7 +73,7 @@ Public Class CartridgeFormTests
 
     <Fact>
     Public Sub DeleteOnlyOnYes()
-        StoreCartridge("T-DEL", "40.5")
+        StoreCartridge("T-DEL")
         form.txbPV_SN.Text = "T-DEL"
 
         Dim said = Answering(Sub() form.btnDeleteDB.PerformClick(), DialogResult.No, DialogResult.OK)
@@ -87,7 +87,7 @@ Public Class CartridgeFormTests
 
     <Fact>
     Public Sub SendStoresNewRowsAndKeepsDuplicates()
-        StoreCartridge("T-DUP", "40.5")
+        StoreCartridge("T-DUP")
         form.DataGridView.Rows.Add("1", "T-NEW", "41", "110", "2.4", "4.8", "")
         form.DataGridView.Rows.Add("2", "T-DUP", "42", "111", "2.5", "4.9", "")
         form.txbPVdate.Text = "2021-06-01"

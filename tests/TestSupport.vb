@@ -45,7 +45,7 @@ Module TestSupport
         Return Scalar("select concat_ws('|', TestStep, PV_Date, PV_Frequency, PV_Impedance, PV_Capacitance, PV_Resistance) from telranorCartridgeTbl where PV_SN = @p0", serial)
     End Function
 
-    Public Sub StoreCartridge(serial As String, frequency As String)
-        Scalar("insert telranorCartridgeTbl values('1', @p0, '2021-05-03', @p1, '120', '2.2', '5.1')", serial, frequency)
+    Public Sub StoreCartridge(serial As String)
+        Scalar("insert telranorCartridgeTbl values('1', @p0, '2021-05-03', '40.5', '120', '2.2', '5.1')", serial)
     End Sub
 End Module
