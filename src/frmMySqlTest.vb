@@ -167,7 +167,7 @@ Public Class frmMySqlTest
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        Dim test_step, serial_no, PV_Date, PV_freq, PV_Z, PV_C, PV_R, iso As String
+        Dim test_step, serial_no, PV_Date, PV_freq, PV_Z, PV_C, PV_R, stored_count As String
         Dim Dup_count As Integer
         Try
 
@@ -191,10 +191,10 @@ Public Class frmMySqlTest
 
                 cmd = "select count(PV_SN) from telranorCartridgeTbl where PV_SN = '" & MySqlHelper.EscapeString(serial_no) & "';"
                 MySqlModule.DBQueryReader(cmd)
-                iso = MySqlModule.sqlDataQuery(0)
+                stored_count = MySqlModule.sqlDataQuery(0)
                 ' The count comes back as text, so only "0" counts as unregistered and inserts.
                 ' Any other count leaves the row and adds to Dup_count.
-                If iso = "0" Then
+                If stored_count = "0" Then
                     cmd = "insert telranorCartridgeTbl(TestStep,PV_Date, PV_SN,PV_Frequency,PV_Impedance,PV_Capacitance,PV_Resistance) " &
                             "value('" & test_step & "','" & MySqlHelper.EscapeString(PV_Date) & "','" & MySqlHelper.EscapeString(serial_no) & "','" & MySqlHelper.EscapeString(PV_freq) & "','" & MySqlHelper.EscapeString(PV_Z) & "','" & MySqlHelper.EscapeString(PV_C) & "','" & MySqlHelper.EscapeString(PV_R) & "');"
                     MySqlModule.DBCommand(cmd)
