@@ -236,7 +236,7 @@ Public Class frmMySqlTest
             Else
                 txbPV_SN.Text = DataGridView.Rows(e.RowIndex).Cells(1).Value.ToString
                 ' The date comes from the bulk date box, not from the grid row.
-                txbPV_Date.Text = txbPVdate.Text.ToString
+                txbPV_Date.Text = txbPVdate.Text
                 txbPV_Freq.Text = DataGridView.Rows(e.RowIndex).Cells(2).Value.ToString
                 txbPV_Z.Text = DataGridView.Rows(e.RowIndex).Cells(3).Value.ToString
                 txbPV_C.Text = DataGridView.Rows(e.RowIndex).Cells(4).Value.ToString
