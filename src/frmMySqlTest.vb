@@ -9,7 +9,7 @@ Public Class frmMySqlTest
     Private objBook As Excel._Workbook
 
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMySqlTest_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         DataGridView.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         ' Cells 1 to 5 are read by index elsewhere, so this column order must stay fixed.
